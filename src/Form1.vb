@@ -51,6 +51,37 @@ Public Class Form1
         End Get
     End Property
 
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Tipo starts at "500", so Cancel gives the starting layout and board.
+        OTSMCancel_Click(sender, e)
+        TSTBdim.Text = "500x500"
+        CurrentColor = colore_
+        TSTBcolore.BackColor = colore_
+        CurrentCursor = Me.Cursor
+    End Sub
+
+    ''' <summary>
+    ''' Every reset block assigns the background, so the board is rebuilt empty at its size here.
+    ''' The frame outside DrawArea, below the menu strip, moves the window.
+    ''' </summary>
+    Private Sub Form1_BackgroundImageChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.BackgroundImageChanged
+        Lavagna = New Rectangle(New Point(0, 0), Me.BackgroundImage.Size)
+        DrawArea = Rectangle.FromLTRB(10, MenuStrip1.Bottom + 10, Lavagna.Right - 10, Lavagna.Bottom - 10)
+        Immagine = New Bitmap(Lavagna.Width, Lavagna.Height)
+        graph = Graphics.FromImage(Immagine)
+        graph.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+        Me.Invalidate()
+    End Sub
+
+    Private Sub Me_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Draw = PtInArea(e.Location, DrawArea)
+        If Draw Then
+            InitDraw = e.Location
+        Else
+            mouseOffset = New Point(Me.Location.X - Control.MousePosition.X, Me.Location.Y - Control.MousePosition.Y)
+        End If
+    End Sub
+
     Private Sub Me_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If PtInArea(e.Location, Lavagna, DrawArea) Then
             Me.Cursor = Cursors.Hand
@@ -484,12 +515,11 @@ Public Class Form1
                     ' Tile repeats the image when the ellipse is larger than the bitmap.
                     br.WrapMode = Drawing2D.WrapMode.Tile
 
-                    ' The image is painted straight onto the form, not into Immagine, so the next
-                    ' repaint covers it and no save includes it.
-                    Dim g As Graphics = Me.CreateGraphics
+                    Dim g As Graphics = Graphics.FromImage(Immagine)
                     g.FillEllipse(br, New RectangleF(90, 110, grandezzax_, grandezzay_))
 
                     g.Dispose()
+                    Me.Invalidate()
                 End If
             End Using
         Catch ex As System.IO.FileNotFoundException
