@@ -35,6 +35,7 @@ Partial Class FrmHelp
         Me.TxtGuida.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.TxtGuida.Size = New System.Drawing.Size(460, 360)
         Me.TxtGuida.TabIndex = 0
+        Me.TxtGuida.TabStop = False
         Me.TxtGuida.Lines = New String() { _
             "Scarabocchio Plus è una lavagna su cui disegnare col mouse.", _
             "", _
