@@ -67,10 +67,18 @@ Public Class Form1
     Private Sub Form1_BackgroundImageChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.BackgroundImageChanged
         Lavagna = New Rectangle(New Point(0, 0), Me.BackgroundImage.Size)
         DrawArea = Rectangle.FromLTRB(10, MenuStrip1.Bottom + 10, Lavagna.Right - 10, Lavagna.Bottom - 10)
+        If graph IsNot Nothing Then graph.Dispose()
         Immagine = New Bitmap(Lavagna.Width, Lavagna.Height)
         graph = Graphics.FromImage(Immagine)
         graph.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
         Me.Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' graph goes before the board's bitmap, which the finalizer may otherwise free first.
+    ''' </summary>
+    Private Sub Form1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If graph IsNot Nothing Then graph.Dispose()
     End Sub
 
     Private Sub Me_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -102,9 +110,13 @@ Public Class Form1
                     If CurrentColor = Color.Black Then
                         ' The dot is 20 px across and centred on the previous point, which matches
                         ' the 10 px margin above.
-                        graph.FillEllipse(New SolidBrush(CurrentColor), New Rectangle(InitDraw.X - 10, InitDraw.Y - 10, 20, 20))
+                        Using b As New SolidBrush(CurrentColor)
+                            graph.FillEllipse(b, New Rectangle(InitDraw.X - 10, InitDraw.Y - 10, 20, 20))
+                        End Using
                     Else
-                        graph.DrawLine(New Pen(CurrentColor, 5), InitDraw, e.Location)
+                        Using p As New Pen(CurrentColor, 5)
+                            graph.DrawLine(p, InitDraw, e.Location)
+                        End Using
                     End If
                     ' Only a left drag moves the start point forward; with any other button every
                     ' line starts from the same point.
@@ -180,6 +192,7 @@ Public Class Form1
                   g As Graphics = Graphics.FromImage(b)
                 ' Black becomes transparent in Immagine itself, not in a copy, before the
                 ' thumbnail is taken.
+                graph.Dispose()
                 Immagine.MakeTransparent(Color.Black)
                 ' graph is built again on Immagine right after MakeTransparent, so later strokes
                 ' go to the bitmap as it now is.
@@ -188,7 +201,6 @@ Public Class Form1
                 g.DrawImage(Immagine, New Rectangle(0, 0, WidthHeight, WidthHeight))
                 ' b is disposed at End Using, so the menu item keeps a clone.
                 SalvaImmagine.Image = DirectCast(b.Clone, Image)
-                salvato = True
             End Using
         Catch ex As Exception
             ' Also reached when Immagine is Nothing.
@@ -203,9 +215,11 @@ Public Class Form1
         Using a As New SaveFileDialog
             a.Filter = "Immagini png|*.png"
             a.FileName = "Nuova immagine"
+            a.RestoreDirectory = True
             If a.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Try
                     If sender Is SalvaImmagine Then
+                        graph.Dispose()
                         Immagine.MakeTransparent(Color.Black)
                         graph = Graphics.FromImage(Immagine)
                         graph.SmoothingMode = Drawing2D.SmoothingMode.None
@@ -237,13 +251,13 @@ Public Class Form1
         Dim r As Integer = 100
 
 
-        ' Chiuso is set by Close when the user chose to save. After the dialog the board is reset
-        ' to the current size and the flag is cleared.
-        If Chiuso = True Then
+        ' Chiuso is set by Close when the user chose to save. After a save that succeeded the board
+        ' is reset to the current size; the flag is cleared in any case.
+        If Chiuso = True And salvato = True Then
             If Tipo = "250" Then
                 Me.BackgroundImage = Drawing.Image.FromFile(My.Computer.FileSystem.CurrentDirectory & "/immagini/sfondo250.jpg")
-                ' Each size makes the form the board plus 20 wide. For 250 and 500 the tools sit
-                ' at board height plus 3 (250 gives 270 and 253). These per-size values are
+                ' Each size makes the form the board plus 20 wide, and the tools sit at board
+                ' height plus 3 (250 gives 270 and 253). These per-size values are
                 ' repeated in the size, Cancel, Close and New handlers and must stay equal.
                 Me.Width = 270
                 Me.Height = 270
@@ -262,13 +276,10 @@ Public Class Form1
                 Me.Width = 1020
                 Me.Height = 600
                 grandezzax_ = 1000
-                ' The height is read back after it is set, so it holds the form height as applied
-                ' rather than a constant.
-                grandezzay_ = Me.Height
-                Me.GroupBox1.Location = New Point(0, Me.Height)
+                grandezzay_ = 800
+                Me.GroupBox1.Location = New Point(0, 803)
             End If
         End If
-        salvato = True
         Chiuso = False
     End Sub
 
@@ -305,8 +316,8 @@ Public Class Form1
         Me.Width = 1020
         Me.Height = 600
         grandezzax_ = 1000
-        grandezzay_ = Me.Height
-        Me.GroupBox1.Location = New Point(0, Me.Height)
+        grandezzay_ = 800
+        Me.GroupBox1.Location = New Point(0, 803)
        Tipo = "1000"
        TSTBdim.Text = "1000x800"
         End If
@@ -334,9 +345,8 @@ Public Class Form1
     End Sub
 
     Private Sub OTSMcolor_Click(ByVal sender As System.object, ByVal e As System.EventArgs) Handles OTSMcolor.Click
-        ' The dialog result is not checked. After Cancel, ColorDialog1.Color keeps its last value
-        ' and the pen takes that colour.
-        Me.ColorDialog1.ShowDialog()
+        ' After Cancel the pen keeps its colour.
+        If Me.ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         CurrentColor = ColorDialog1.Color
             colore_ = CurrentColor
             TSTBcolore.BackColor = colore_
@@ -388,8 +398,8 @@ Public Class Form1
             Me.Width = 1020
             Me.Height = 600
             grandezzax_ = 1000
-            grandezzay_ = Me.Height
-            Me.GroupBox1.Location = New Point(0, Me.Height)
+            grandezzay_ = 800
+            Me.GroupBox1.Location = New Point(0, 803)
         End If
     End Sub
     Private Sub OTSMabout_Click(ByVal sender As System.object, ByVal e As System.EventArgs) Handles OTSMabout.Click
@@ -427,8 +437,8 @@ Public Class Form1
                     Me.Width = 1020
                     Me.Height = 600
                     grandezzax_ = 1000
-                    grandezzay_ = Me.Height
-                    Me.GroupBox1.Location = New Point(0, Me.Height)
+                    grandezzay_ = 800
+                    Me.GroupBox1.Location = New Point(0, 803)
                 End If
             Else
                 Chiuso = True
@@ -502,10 +512,11 @@ Public Class Form1
     End Sub
     Private Sub OTSMopen_Click(ByVal sender As System.object, ByVal e As System.EventArgs) Handles OTSMopen.Click
         Try
-            Using a As New SaveFileDialog
+            Using a As New OpenFileDialog
                 a.Filter = "Immagini png|*.png"
                 a.Filter = "Immagini png|*.png"
                 a.FileName = "Nuova immagine"
+                a.RestoreDirectory = True
                 If a.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                     Dim bmp As Bitmap = CType(Drawing.Bitmap.FromFile(a.FileName, True), Bitmap)
@@ -519,10 +530,12 @@ Public Class Form1
                     g.FillEllipse(br, New RectangleF(90, 110, grandezzax_, grandezzay_))
 
                     g.Dispose()
+                    br.Dispose()
+                    bmp.Dispose()
                     Me.Invalidate()
                 End If
             End Using
-        Catch ex As System.IO.FileNotFoundException
+        Catch ex As Exception
             MessageBox.Show("There was an error opening the bitmap." & _
                       "Please check the path.")
         End Try

@@ -7,6 +7,11 @@ Module Comandi
     Friend ReadOnly Si As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.Yes
     Friend ReadOnly No As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.No
     Friend ReadOnly Ok As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.OK
+    Friend ReadOnly Annulla As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.Cancel
+    ''' <summary>
+    ''' Answers that no window took; they are dropped when the test ends.
+    ''' </summary>
+    Private ReadOnly Attese As New List(Of Timer)
 
     ''' <summary>
     ''' Runs a test on the main form as the program makes it (My.Forms), shown, then closed.
@@ -18,6 +23,8 @@ Module Comandi
         Try
             prova(f)
         Finally
+            Attese.ForEach(Sub(t) t.Stop())
+            Attese.Clear()
             f.Dispose()
         End Try
     End Sub
@@ -42,11 +49,13 @@ Module Comandi
                 Dim d = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso Not aperte.Contains(x))
                 If d Is Nothing Then Return
                 t.Stop()
+                Attese.Remove(t)
                 ' A busy timer does not tick, so the next answer, maybe for a window that this
                 ' one opens, has its own.
                 If risposte.Length > 1 Then Rispondi(risposte.Skip(1).ToArray())
                 risposte(0)(d)
             End Sub
+        Attese.Add(t)
         t.Start()
     End Sub
 

@@ -113,6 +113,10 @@ Public Class Form1Tests
                        Assert.Equal(New Size(250, 250), f.BackgroundImage.Size)
                        Assert.Equal(New Size(250, 250), f.Immagine.Size)
                        Assert.True(Vuoto(f.Immagine, 150, 100))
+                       Rispondi(Si)
+                       f.TSMper2.PerformClick()
+                       Assert.Equal(New Size(1000, 800), New Size(f.grandezzax, f.grandezzay))
+                       Assert.True(f.GroupBox1.Top >= f.Immagine.Height)
                    End Sub)
     End Sub
 
@@ -125,6 +129,7 @@ Public Class Form1Tests
                        f.OTSMCancel.PerformClick()
                        Assert.Equal(New Size(1000, 800), f.Immagine.Size)
                        Assert.True(Vuoto(f.Immagine, 150, 100))
+                       Assert.True(f.GroupBox1.Top >= f.Immagine.Height)
                    End Sub)
     End Sub
 
@@ -155,6 +160,21 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Sub CloseWithACancelledSaveKeepsTheDrawingUnsaved()
+        ConLavagna(Sub(f)
+                       Tratto(f, New Point(100, 100), New Point(200, 100))
+                       Rispondi(Si)
+                       f.OTSMclose.PerformClick()
+                       Rispondi(Annulla)
+                       f.SalvaImmagine.PerformClick()
+                       Assert.False(Vuoto(f.Immagine, 150, 100))
+                       Rispondi(Si)
+                       f.OTSMexit.PerformClick()
+                       Assert.False(f.IsDisposed)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Sub NewGoesBackToAnEmpty500Board()
         ConLavagna(Sub(f)
                        Rispondi(Si)
@@ -175,9 +195,14 @@ Public Class Form1Tests
             g.Clear(Color.Red)
             b.Save(p)
         End Using
+        Dim titolo As String = Nothing
         ConLavagna(Sub(f)
-                       Rispondi(NomeFile(p), Ok)
+                       Rispondi(Sub(d)
+                                    titolo = d.Text
+                                    NomeFile(p)(d)
+                                End Sub, Ok)
                        f.OTSMopen.PerformClick()
+                       Assert.Equal("Open", titolo)
                        Assert.Equal(Rosso, f.Immagine.GetPixel(340, 360).ToArgb)
                    End Sub)
     End Sub
@@ -199,6 +224,17 @@ Public Class Form1Tests
                        Rispondi(No)
                        f.OTSMexit.PerformClick()
                        Assert.True(f.IsDisposed)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub ExitWithSavingWaitsForTheSave()
+        ConLavagna(Sub(f)
+                       Tratto(f, New Point(100, 100), New Point(200, 100))
+                       Rispondi(Si)
+                       f.OTSMexit.PerformClick()
+                       Assert.False(f.IsDisposed)
+                       Assert.True(f.ContextMenuStrip1.Visible)
                    End Sub)
     End Sub
 
