@@ -197,6 +197,8 @@ Public Class Form1Tests
         End Using
         Dim titolo As String = Nothing
         ConLavagna(Sub(f)
+                       ' Ok would answer a save dialog's overwrite question, so that a save dialog
+                       ' makes the test fail rather than hang.
                        Rispondi(Sub(d)
                                     titolo = d.Text
                                     NomeFile(p)(d)
