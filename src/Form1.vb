@@ -289,8 +289,8 @@ Public Class Form1
 
         result = MsgBox("Attenzione il cambiamento di dimensioni cancellera' la lavagna, vuoi continuare?", MsgBoxStyle.YesNo, "Richiesta")
 
-        ' Only an explicit No cancels. MsgBoxResult.No and DialogResult.No share the same value.
-        If result <> DialogResult.No Then
+        ' Only an explicit No cancels.
+        If result <> MsgBoxResult.No Then
 
         Me.BackgroundImage = Drawing.Image.FromFile(My.Computer.FileSystem.CurrentDirectory & "/immagini/sfondo500.jpg")
         Me.Width = 520
@@ -310,7 +310,7 @@ Public Class Form1
 
         result = MsgBox("Attenzione il cambiamento di dimensioni cancellera' la lavagna, vuoi continuare?", MsgBoxStyle.YesNo, "Richiesta")
 
-        If result <> DialogResult.No Then
+        If result <> MsgBoxResult.No Then
 
         Me.BackgroundImage = Drawing.Image.FromFile(My.Computer.FileSystem.CurrentDirectory & "/immagini/sfondo1000.jpg")
         Me.Width = 1020
@@ -330,7 +330,7 @@ Public Class Form1
 
         result = MsgBox("Attenzione il cambiamento di dimensioni cancellera' la lavagna, vuoi continuare?", MsgBoxStyle.YesNo, "Richiesta")
 
-        If result <> DialogResult.No Then
+        If result <> MsgBoxResult.No Then
 
             Me.Height = 270
             Me.BackgroundImage = Drawing.Image.FromFile(My.Computer.FileSystem.CurrentDirectory & "/immagini/sfondo250.jpg")
@@ -363,7 +363,7 @@ Public Class Form1
         If salvato = False Then
             result = MsgBox("Attenzione la lavagna/disegno non è stata salvata, vuoi salvarla?", MsgBoxStyle.YesNo, "Richiesta")
 
-            If result = DialogResult.No Then
+            If result = MsgBoxResult.No Then
                 Me.Close()
                 Exit Sub
             End If
@@ -417,7 +417,7 @@ Public Class Form1
         If salvato = False Then
             result = MsgBox("Attenzione la lavagna/disegno non è stata salvata, vuoi salvarla?", MsgBoxStyle.YesNo, "Richiesta")
 
-            If result = DialogResult.No Then
+            If result = MsgBoxResult.No Then
                 If Tipo = "250" Then
                     Me.BackgroundImage = Drawing.Image.FromFile(My.Computer.FileSystem.CurrentDirectory & "/immagini/sfondo250.jpg")
                     Me.Width = 270
@@ -468,11 +468,11 @@ Public Class Form1
 
             result = MsgBox("Attenzione la lavagna/disegno non è stata salvata, vuoi salvarla?", MsgBoxStyle.YesNo, "Richiesta")
 
-            If result = DialogResult.No Then
+            If result = MsgBoxResult.No Then
 
                 result2 = MsgBox("Attenzione il cambiamento di dimensioni cancellera' la lavagna, vuoi continuare?", MsgBoxStyle.YesNo, "Richiesta")
 
-                If result2 <> DialogResult.No Then
+                If result2 <> MsgBoxResult.No Then
                     Me.BackgroundImage = Drawing.Image.FromFile(My.Computer.FileSystem.CurrentDirectory & "/immagini/sfondo500.jpg")
                     Me.Width = 520
                     Me.Height = 602
@@ -494,7 +494,7 @@ Public Class Form1
 
             result2 = MsgBox("Attenzione il cambiamento di dimensioni cancellera' la lavagna, vuoi continuare?", MsgBoxStyle.YesNo, "Richiesta")
 
-            If result2 <> DialogResult.No Then
+            If result2 <> MsgBoxResult.No Then
 
                 Me.BackgroundImage = Drawing.Image.FromFile(My.Computer.FileSystem.CurrentDirectory & "/immagini/sfondo500.jpg")
                 Me.Width = 520
