@@ -248,7 +248,6 @@ Public Class Form1
             End If
 
         End Using
-        Dim r As Integer = 100
 
 
         ' Chiuso is set by Close when the user chose to save. After a save that succeeded the board
@@ -348,9 +347,6 @@ Public Class Form1
         ' After Cancel the pen keeps its colour.
         If Me.ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         CurrentColor = ColorDialog1.Color
-            colore_ = CurrentColor
-            TSTBcolore.BackColor = colore_
-            CurrentColor = ColorDialog1.Color
             colore_ = CurrentColor
             TSTBcolore.BackColor = colore_
     End Sub
@@ -513,7 +509,6 @@ Public Class Form1
     Private Sub OTSMopen_Click(ByVal sender As System.object, ByVal e As System.EventArgs) Handles OTSMopen.Click
         Try
             Using a As New OpenFileDialog
-                a.Filter = "Immagini png|*.png"
                 a.Filter = "Immagini png|*.png"
                 a.FileName = "Nuova immagine"
                 a.RestoreDirectory = True
