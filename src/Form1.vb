@@ -3,7 +3,7 @@ Public Class Form1
 #Region "Variables"
 
     ''' <summary>
-    ''' From its use, DrawArea is the drawable part of the board Lavagna. A drag inside Lavagna but
+    ''' DrawArea is the drawable part of the board Lavagna. A drag inside Lavagna but
     ''' outside DrawArea moves the window instead of drawing.
     ''' </summary>
     Public DrawArea As Rectangle
